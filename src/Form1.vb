@@ -228,6 +228,10 @@ Public Class Form1
         open.ShowDialog()
     End Sub
 
+    Private Sub open_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles open.FileOk
+        mainweb.Navigate(open.FileName)
+    End Sub
+
     Private Sub btnHMEconfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHMEconfig.Click
         hmesets.ShowDialog()
     End Sub
