@@ -448,6 +448,7 @@ Partial Class Form1
         Me.txtURL.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
         Me.txtURL.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.AllUrl
         Me.txtURL.Name = "txtURL"
+        Me.txtURL.TextBox.MinimumSize = New System.Drawing.Size(720, 0)
         Me.txtURL.Size = New System.Drawing.Size(720, 25)
         '
         'btnGO

@@ -12,7 +12,7 @@ Namespace Global.Mono.WebKit
         ' The browser's own home page, where GoHome goes.
         Private Const HomePage As String = "about:blank"
 
-        Private control As System.Windows.Forms.WebBrowser
+        Private browser As System.Windows.Forms.WebBrowser
         Private navigating As WebBrowserNavigatingEventArgs
         Private ReadOnly history As New List(Of String)
         Private index As Integer = -1
@@ -22,9 +22,9 @@ Namespace Global.Mono.WebKit
         ' Mono hands in the handle of its WebBrowser control. Reading Document once the load is
         ' done gives DocumentTitle its value before the program's own DocumentCompleted runs.
         Public Function Load(ByVal handle As IntPtr, ByVal width As Integer, ByVal height As Integer) As Boolean Implements IWebBrowser.Load
-            control = CType(Control.FromHandle(handle), System.Windows.Forms.WebBrowser)
-            AddHandler control.Navigating, Sub(s, e) navigating = e
-            AddHandler control.DocumentCompleted, Sub(s, e) control.Document.ToString()
+            browser = CType(Control.FromHandle(handle), System.Windows.Forms.WebBrowser)
+            AddHandler browser.Navigating, Sub(s, e) navigating = e
+            AddHandler browser.DocumentCompleted, Sub(s, e) browser.Document.ToString()
             Return True
         End Function
 
@@ -53,7 +53,7 @@ Namespace Global.Mono.WebKit
             Dim number As Integer = loadNumber
             Task.Run(Sub()
                          Dim html As String = Fetch(url)
-                         control.BeginInvoke(New MethodInvoker(Sub() Finish(number, url, html)))
+                         browser.BeginInvoke(New MethodInvoker(Sub() Finish(number, url, html)))
                      End Sub)
         End Sub
 
@@ -150,7 +150,7 @@ Namespace Global.Mono.WebKit
 
         Public ReadOnly Property Initialized As Boolean Implements IWebBrowser.Initialized
             Get
-                Return control IsNot Nothing
+                Return browser IsNot Nothing
             End Get
         End Property
 

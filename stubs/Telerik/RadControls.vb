@@ -98,8 +98,11 @@ Namespace Telerik.WinControls.UI
                 Dim page As TabPage = commandTab.Tab.Page
                 page.Controls.Add(commandTab.Tab.ContentPanel)
                 For Each chunk As RadRibbonBarChunk In commandTab.Items
-                    Dim buttons As New ToolStrip() With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden, .RenderMode = ToolStripRenderMode.System, .AutoSize = True}
-                    If chunk.Orientation = Orientation.Vertical Then buttons.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
+                    Dim buttons As New ToolStrip() With {.Dock = DockStyle.None, .Location = New Point(3, 16), .GripStyle = ToolStripGripStyle.Hidden, .RenderMode = ToolStripRenderMode.System, .AutoSize = True}
+                    If chunk.Orientation = Orientation.Vertical Then
+                        buttons.LayoutStyle = ToolStripLayoutStyle.Table
+                        CType(buttons.LayoutSettings, TableLayoutSettings).ColumnCount = 2
+                    End If
                     For Each item As RadItem In chunk.Items
                         buttons.Items.Add(item.Show(New ToolStripButton()))
                     Next

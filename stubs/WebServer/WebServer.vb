@@ -12,7 +12,7 @@ Module WebServer
             Using client As TcpClient = listener.AcceptTcpClient()
                 Try
                     Answer(client.GetStream(), root)
-                Catch ex As IOException
+                Catch ex As Exception
                     Console.WriteLine(ex.Message)
                 End Try
             End Using
