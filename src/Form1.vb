@@ -80,6 +80,7 @@ Public Class Form1
             Dim doc As New XmlDocument
             doc.XmlResolver = Nothing
             doc.Load(payload)
+            myresponse.Close()
 
             If doc.InnerText = "" Then
             Else
@@ -252,6 +253,7 @@ Public Class Form1
             Dim doc As New XmlDocument
             doc.XmlResolver = Nothing
             doc.Load(payload)
+            myresponse.Close()
 
 
             If doc.InnerText = "" Then

@@ -14,6 +14,7 @@ Public Module Ui
 
     Sub New()
         Directory.CreateDirectory(Root)
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Root, "settings"))
         Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
         Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -27,6 +28,7 @@ Public Module Ui
         server.BeginOutputReadLine()
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub(s, e) server.Kill()
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")
+        ServeFeed("<update></update>")
         Do
             Try
                 Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
@@ -60,6 +62,7 @@ Public Module Ui
                              form.Dispose()
                          Next
                          MyProject.Forms.Form1 = Nothing
+                         ServeFeed("<update></update>")
                          done.Set()
                      End Try
                  End Sub)
@@ -75,10 +78,17 @@ Public Module Ui
         IO.File.WriteAllText(file, text)
     End Sub
 
+    ' Serves the update feed, or none; each test starts with an empty one.
+    Public Sub ServeFeed(ByVal text As String)
+        Dim file As String = Path.Combine(Root, "www", "update-server.example", "update", "gw402.xml")
+        If text Is Nothing Then IO.File.Delete(file) Else Serve("http://update-server.example/update/gw402.xml", text)
+    End Sub
+
     ' Shows Form1 as the program does and waits for its first page.
-    Public Function Start(Optional ByVal lang As String = "en") As Form1
+    Public Function Start(Optional ByVal lang As String = "en", Optional ByVal theme As String = "Silver") As Form1
         MySettings.Default.Reset()
         MySettings.Default.lang = lang
+        MySettings.Default.theme = theme
         Dim form As Form1 = MyProject.Forms.Form1
         form.Show()
         WaitFor(Function() form.status.Text = "done." OrElse form.status.Text = "concluído.")
@@ -94,13 +104,15 @@ Public Module Ui
         Loop
     End Sub
 
-    ' Runs a step that shows a modal form, and returns that form's caption after closing it.
-    Public Function Answer(ByVal modalStep As Action, Optional ByVal onShown As Action(Of Form) = Nothing) As String
+    ' Runs a step that may show a modal form, and returns that form's caption (Nothing if none
+    ' showed) after closing it, or after onShown, which then closes it.
+    Public Function Answer(ByVal modalStep As Action, Optional ByVal onShown As Action(Of Object) = Nothing) As String
         Dim caption As String = Nothing
-        Dim timer As New Windows.Forms.Timer() With {.Interval = 300}
+        Dim timer As New Windows.Forms.Timer() With {.Interval = 200}
         AddHandler timer.Tick, Sub()
-                                   timer.Stop()
                                    Dim shown As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   If Not shown.Modal Then Return
+                                   timer.Stop()
                                    caption = shown.Text
                                    If onShown Is Nothing Then shown.Close() Else onShown(shown)
                                End Sub

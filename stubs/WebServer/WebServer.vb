@@ -34,7 +34,7 @@ Module WebServer
         Dim found As Boolean = file.StartsWith(root) AndAlso IO.File.Exists(file)
         Dim body As Byte() = If(found, IO.File.ReadAllBytes(file), Text.Encoding.ASCII.GetBytes("Not Found"))
         Dim status As String = If(found, "200 OK", "404 Not Found")
-        Console.WriteLine("{0} {1} {2}", request(0), target, status)
+        Console.WriteLine("{0} {1} {2}", request(0), target.AbsoluteUri, status)
         Dim head As Byte() = Text.Encoding.ASCII.GetBytes(String.Format("HTTP/1.0 {0}{3}Content-Type: {1}{3}Content-Length: {2}{3}Connection: close{3}{3}",
             status, If(file.EndsWith(".xml"), "text/xml", "text/html"), body.Length, vbCrLf))
         stream.Write(head, 0, head.Length)
