@@ -62,6 +62,10 @@ Public Module Ui
                              form.Dispose()
                          Next
                          MyProject.Forms.Form1 = Nothing
+                         MyProject.Forms.visualsets = Nothing
+                         MyProject.Forms.hmesets = Nothing
+                         MyProject.Forms.lang_select = Nothing
+                         MyProject.Forms.about = Nothing
                          ServeFeed("<update></update>")
                          done.Set()
                      End Try
