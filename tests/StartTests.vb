@@ -99,13 +99,16 @@ Public Class StartTests
                    MySettings.Default.lang = "en"
                    MySettings.Default.theme = "Black"
                    MySettings.Default.homepage = "ie"
-                   Dim timer As New Windows.Forms.Timer() With {.Interval = 500}
+                   Dim clicks As Integer = 0
+                   Dim timer As New Windows.Forms.Timer() With {.Interval = 1000}
                    AddHandler timer.Tick, Sub()
-                                              timer.Stop()
-                                              MyProject.Forms.Form1.RibbonBar.ExitButton.PerformClick()
+                                              clicks += 1
+                                              If clicks = 1 Then MyProject.Forms.Form1.RibbonBar.ExitButton.PerformClick() Else MyProject.Forms.Form1.Close()
                                           End Sub
                    timer.Start()
                    MyProject.Application.Run(New String() {})
+                   timer.Dispose()
+                   Assert.Equal(1, clicks)
                    MySettings.Default.Reload()
                    Assert.Equal({"en", "Black", "ie"}, {MySettings.Default.lang, MySettings.Default.theme, MySettings.Default.homepage})
                End Sub)

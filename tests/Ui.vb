@@ -109,7 +109,7 @@ Public Module Ui
     End Sub
 
     ' Runs a step that may show a modal form, and returns that form's caption (Nothing if none
-    ' showed) after closing it, or after onShown, which then closes it.
+    ' showed), after onShown, if given, has acted on it and the form is closed.
     Public Function Answer(ByVal modalStep As Action, Optional ByVal onShown As Action(Of Object) = Nothing) As String
         Dim caption As String = Nothing
         Dim timer As New Windows.Forms.Timer() With {.Interval = 200}
@@ -118,7 +118,8 @@ Public Module Ui
                                    If Not shown.Modal Then Return
                                    timer.Stop()
                                    caption = shown.Text
-                                   If onShown Is Nothing Then shown.Close() Else onShown(shown)
+                                   If onShown IsNot Nothing Then onShown(shown)
+                                   shown.Close()
                                End Sub
         timer.Start()
         modalStep()
