@@ -99,6 +99,8 @@ Public Class StartTests
                    MySettings.Default.lang = "en"
                    MySettings.Default.theme = "Black"
                    MySettings.Default.homepage = "ie"
+                   MySettings.Default.transp = "1"
+                   MySettings.Default.balloon = "1"
                    Dim clicks As Integer = 0
                    Dim timer As New Windows.Forms.Timer() With {.Interval = 1000}
                    AddHandler timer.Tick, Sub()
@@ -110,7 +112,7 @@ Public Class StartTests
                    timer.Dispose()
                    Assert.Equal(1, clicks)
                    MySettings.Default.Reload()
-                   Assert.Equal({"en", "Black", "ie"}, {MySettings.Default.lang, MySettings.Default.theme, MySettings.Default.homepage})
+                   Assert.Equal({"en", "Black", "ie", "1", "1"}, {MySettings.Default.lang, MySettings.Default.theme, MySettings.Default.homepage, MySettings.Default.transp, MySettings.Default.balloon})
                End Sub)
     End Sub
 End Class
