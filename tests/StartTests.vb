@@ -1,8 +1,6 @@
 Imports gweb2008.My
 
 Public Class StartTests
-    Const Feed As String = "http://update-server.example/update/gw402.xml"
-
     <Fact>
     Public Sub StartShowsTheRibbonAddressBarAndStatusThenLoadsTheHomePage()
         Serve("http://homepage.example/portal.htm", "<html><head><title>Portal</title></head></html>")

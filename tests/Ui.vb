@@ -9,7 +9,6 @@ Imports gweb2008.My
 ' and the web through the stand-in web server, whose root folder the tests fill.
 Public Module Ui
     Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "gweb2008-tests-" & Process.GetCurrentProcess().Id)
-    Public ReadOnly Requests As New ConcurrentQueue(Of String)
     Private ReadOnly work As New BlockingCollection(Of Action)
 
     Sub New()
@@ -22,10 +21,8 @@ Public Module Ui
         Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
         free.Stop()
         Dim server As New Process()
-        server.StartInfo = New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebServer.exe"), port, Path.Combine(Root, "www"))) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        AddHandler server.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then Requests.Enqueue(e.Data)
+        server.StartInfo = New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebServer.exe"), port, Path.Combine(Root, "www"))) With {.UseShellExecute = False}
         server.Start()
-        server.BeginOutputReadLine()
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub(s, e) server.Kill()
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port & "/")
         ServeFeed("<update></update>")
@@ -74,18 +71,17 @@ Public Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
-    ' Puts a file where the stand-in web server serves http://host/path.
+    ' Puts a file where the stand-in web server serves http://host/path, or removes it for Nothing.
     Public Sub Serve(ByVal url As String, ByVal text As String)
         Dim address As New Uri(url)
         Dim file As String = Path.Combine(Root, "www", address.Host & address.AbsolutePath)
         Directory.CreateDirectory(Path.GetDirectoryName(file))
-        IO.File.WriteAllText(file, text)
+        If text Is Nothing Then IO.File.Delete(file) Else IO.File.WriteAllText(file, text)
     End Sub
 
     ' Serves the update feed, or none; each test starts with an empty one.
     Public Sub ServeFeed(ByVal text As String)
-        Dim file As String = Path.Combine(Root, "www", "update-server.example", "update", "gw402.xml")
-        If text Is Nothing Then IO.File.Delete(file) Else Serve("http://update-server.example/update/gw402.xml", text)
+        Serve("http://update-server.example/update/gw402.xml", text)
     End Sub
 
     ' Shows Form1 as the program does and waits for its first page.
