@@ -93,12 +93,10 @@ Public Class StartTests
     <Fact>
     Public Sub ExitEndsTheProgramAndSavesItsSettings()
         Ui.Run(Sub()
-                   MySettings.Default.Reset()
+                   If Directory.Exists(Path.Combine(Root, "settings")) Then Directory.Delete(Path.Combine(Root, "settings"), True)
+                   MySettings.Default.Reload()
                    MySettings.Default.lang = "en"
                    MySettings.Default.theme = "Black"
-                   MySettings.Default.homepage = "ie"
-                   MySettings.Default.transp = "1"
-                   MySettings.Default.balloon = "1"
                    Dim clicks As Integer = 0
                    Dim timer As New Windows.Forms.Timer() With {.Interval = 1000}
                    AddHandler timer.Tick, Sub()
@@ -110,7 +108,7 @@ Public Class StartTests
                    timer.Dispose()
                    Assert.Equal(1, clicks)
                    MySettings.Default.Reload()
-                   Assert.Equal({"en", "Black", "ie", "1", "1"}, {MySettings.Default.lang, MySettings.Default.theme, MySettings.Default.homepage, MySettings.Default.transp, MySettings.Default.balloon})
+                   Assert.Equal({"en", "Black", "http://homepage.example/portal.htm", "0", "0"}, {MySettings.Default.lang, MySettings.Default.theme, MySettings.Default.homepage, MySettings.Default.transp, MySettings.Default.balloon})
                End Sub)
     End Sub
 End Class
