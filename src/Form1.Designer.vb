@@ -448,7 +448,9 @@ Partial Class Form1
         Me.txtURL.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
         Me.txtURL.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.AllUrl
         Me.txtURL.Name = "txtURL"
+        ' Mono gives the hosted text box no width of its own, and a click on it no txtURL.Click.
         Me.txtURL.TextBox.MinimumSize = New System.Drawing.Size(720, 0)
+        AddHandler Me.txtURL.TextBox.Click, AddressOf Me.txtURL_Click
         Me.txtURL.Size = New System.Drawing.Size(720, 25)
         '
         'btnGO

@@ -18,7 +18,7 @@ Public Class BrowsingTests
                    Dim form As Form1 = Start()
                    Go(form, Page("http://go.example/a.html", "Page A"))
                    Assert.Equal("G-Web 2008 - Page A", form.Text)
-                   form.txtURL.PerformClick()
+                   GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.txtURL.TextBox, {EventArgs.Empty})
                    Assert.Equal("Page A".Length, form.txtURL.SelectionLength)
                End Sub)
     End Sub

@@ -33,7 +33,10 @@ Namespace Global.Mono.WebKit
             If Uri.TryCreate(url, UriKind.Absolute, result) AndAlso (result.IsFile OrElse result.Scheme.StartsWith("http") OrElse url = HomePage) Then
                 Return result.AbsoluteUri
             End If
-            Return New Uri("http://" & url).AbsoluteUri
+            If url = "" Then Return HomePage
+            ' An address that no URI can be made of loads as an about: page that can't be fetched.
+            If Not Uri.TryCreate("http://" & url, UriKind.Absolute, result) Then Return "about:" & Uri.EscapeDataString(url)
+            Return result.AbsoluteUri
         End Function
 
         ' Starts a load, unless a Navigating handler cancels it; Nothing for historyIndex makes
