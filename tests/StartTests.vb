@@ -93,7 +93,8 @@ Public Class StartTests
     <Fact>
     Public Sub ExitEndsTheProgramAndSavesItsSettings()
         Ui.Run(Sub()
-                   If Directory.Exists(Path.Combine(Root, "settings")) Then Directory.Delete(Path.Combine(Root, "settings"), True)
+                   Dim settings As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+                   If Directory.Exists(settings) Then Directory.Delete(settings, True)
                    MySettings.Default.Reload()
                    MySettings.Default.lang = "en"
                    MySettings.Default.theme = "Black"
