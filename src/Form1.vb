@@ -79,8 +79,11 @@ Public Class Form1
             myresponse.GetResponseStream()
             Dim doc As New XmlDocument
             doc.XmlResolver = Nothing
-            doc.Load(payload)
-            myresponse.Close()
+            Try
+                doc.Load(payload)
+            Finally
+                myresponse.Close()
+            End Try
 
             If doc.InnerText = "" Then
             Else
@@ -252,8 +255,11 @@ Public Class Form1
             myresponse.GetResponseStream()
             Dim doc As New XmlDocument
             doc.XmlResolver = Nothing
-            doc.Load(payload)
-            myresponse.Close()
+            Try
+                doc.Load(payload)
+            Finally
+                myresponse.Close()
+            End Try
 
 
             If doc.InnerText = "" Then

@@ -46,21 +46,27 @@ Public Class StartTests
     <InlineData("<update>http://update-server.example/gw.exe</update>", "Update")>
     <InlineData("<update></update>", Nothing)>
     <InlineData(Nothing, Nothing)>
+    <InlineData("not xml", Nothing)>
     Public Sub StartShowsTheUpdateNoticeOnlyForAFeedWithText(ByVal feedText As String, ByVal caption As String)
         ServeFeed(feedText)
-        Ui.Run(Sub() Assert.Equal(caption, Answer(Sub() Start())))
+        Ui.Run(Sub()
+                   Assert.Equal(caption, Answer(Sub() Start()))
+                   Assert.Equal(0, FeedConnections())
+               End Sub)
     End Sub
 
     <Theory>
     <InlineData("<update></update>", "No Updates")>
     <InlineData("<update>not an address</update>", "Could not check for updates")>
     <InlineData(Nothing, "Could not check for updates")>
+    <InlineData("not xml", "Could not check for updates")>
     Public Sub CheckForUpdatesTellsWhatTheFeedHolds(ByVal feedText As String, ByVal caption As String)
         Ui.Run(Sub()
                    Dim form As Form1 = Start()
                    ServeFeed(feedText)
                    Assert.Equal(caption, Answer(Sub() form.btnUPD.PerformClick()))
                    Assert.True(form.Visible)
+                   Assert.Equal(0, FeedConnections())
                End Sub)
     End Sub
 

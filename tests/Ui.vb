@@ -10,6 +10,7 @@ Imports gweb2008.My
 Public Module Ui
     Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "gweb2008-tests-" & Process.GetCurrentProcess().Id)
     Private ReadOnly work As New BlockingCollection(Of Action)
+    Private Const Feed As String = "http://update-server.example/update/gw402.xml"
 
     Sub New()
         Directory.CreateDirectory(Root)
@@ -81,8 +82,13 @@ Public Module Ui
 
     ' Serves the update feed, or none; each test starts with an empty one.
     Public Sub ServeFeed(ByVal text As String)
-        Serve("http://update-server.example/update/gw402.xml", text)
+        Serve(Feed, text)
     End Sub
+
+    ' The connections to the update feed's server that are still open.
+    Public Function FeedConnections() As Integer
+        Return Net.ServicePointManager.FindServicePoint(New Uri(Feed), Net.WebRequest.DefaultWebProxy).CurrentConnections
+    End Function
 
     ' Shows Form1 as the program does and waits for its first page.
     Public Function Start(Optional ByVal lang As String = "en", Optional ByVal theme As String = "Silver") As Form1
