@@ -216,7 +216,7 @@ Public Class Form1
         Else
             open.Filter = "Páginas da Web (*.html)|*.html|Páginas de Ficheiro único (*.mht)|*.mht|Documentos de Texto (*.txt)|*.txt|Todos os Ficheiros (*.**)|*.**"
         End If
-        open.InitialDirectory = "MyDocuments"
+        open.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         open.ShowDialog()
     End Sub
 
@@ -228,7 +228,7 @@ Public Class Form1
         Else
             open.Filter = "Páginas da Web (*.html)|*.html|Páginas de Ficheiro único (*.mht)|*.mht|Documentos de Texto (*.txt)|*.txt|Todos os Ficheiros (*.**)|*.**"
         End If
-        open.InitialDirectory = "MyDocuments"
+        open.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         open.ShowDialog()
     End Sub
 
