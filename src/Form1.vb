@@ -72,9 +72,9 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Dim updaterss As String = "http://update-server.example/update/gw402.xml"
-            Dim fastmode As WebRequest = WebRequest.Create(updaterss)
+            Dim myrequest As WebRequest = WebRequest.Create(updaterss)
             Dim myresponse As WebResponse = _
-            fastmode.GetResponse()
+            myrequest.GetResponse()
             Dim payload As System.IO.Stream = _
             myresponse.GetResponseStream()
             Dim doc As New XmlDocument
@@ -248,9 +248,9 @@ Public Class Form1
     Private Sub btnUPD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUPD.Click
         Try
             Dim updaterss As String = "http://update-server.example/update/gw402.xml"
-            Dim fastmode As WebRequest = WebRequest.Create(updaterss)
+            Dim myrequest As WebRequest = WebRequest.Create(updaterss)
             Dim myresponse As WebResponse = _
-            fastmode.GetResponse()
+            myrequest.GetResponse()
             Dim payload As System.IO.Stream = _
             myresponse.GetResponseStream()
             Dim doc As New XmlDocument
