@@ -148,7 +148,7 @@ Public Class Form1
     Private Sub mainweb_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles mainweb.DocumentCompleted
 
 
-        progressbar.Value = "0"
+        progressbar.Value = 0
         progressbar.Visible = False
 
         Me.Text = String.Format("G-Web 2008 - {0}", mainweb.DocumentTitle)
@@ -176,7 +176,7 @@ Public Class Form1
     Private Sub mainweb_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles mainweb.Navigating
         progressbar.Visible = True
 
-        progressbar.Value = "50"
+        progressbar.Value = 50
         If My.Settings.lang = "en" Then
             Me.Text = "G-Web 2008 - loading..."
         Else
@@ -354,6 +354,6 @@ Public Class Form1
     End Sub
 
     Private Sub mainweb_Navigated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles mainweb.Navigated
-        progressbar.Value = "100"
+        progressbar.Value = 100
     End Sub
 End Class

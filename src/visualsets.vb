@@ -77,7 +77,7 @@ Public Class visualsets
         If My.Settings.transp = "1" Then
             Me.Opacity = 0.85
         Else
-            Me.Opacity = 1.0F
+            Me.Opacity = 1.0
         End If
 
         ' The box is only ever checked here, so otherwise it keeps its unchecked designer state.
